@@ -50,33 +50,33 @@ Public Class Form1
 
 
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
-        Dim hello As Integer
-        Dim hello1 As String = ""
-        hello = Usb_Qu_Getstate()
+        Dim state As Integer
+        Dim stateText As String = ""
+        state = Usb_Qu_Getstate()
         ' Each of the four outputs is one bit of the state value, bit 0 for index_0 through bit 3
         ' for index_3. Higher bits are ignored. For example, state 5 (binary 0101) shows index_0
         ' and index_2 as O and the others as X.
-        If (hello And &H1) = 1 Then
-            hello1 = hello1 + "index_0(O)  "
+        If (state And &H1) = 1 Then
+            stateText = stateText + "index_0(O)  "
         Else
-            hello1 = hello1 + "index_0(X)  "
+            stateText = stateText + "index_0(X)  "
         End If
-        If (hello And &H2) = 2 Then
-            hello1 = hello1 + "index_1(O)  "
+        If (state And &H2) = 2 Then
+            stateText = stateText + "index_1(O)  "
         Else
-            hello1 = hello1 + "index_1(X)  "
+            stateText = stateText + "index_1(X)  "
         End If
-        If (hello And &H4) = 4 Then
-            hello1 = hello1 + "index_2(O)  "
+        If (state And &H4) = 4 Then
+            stateText = stateText + "index_2(O)  "
         Else
-            hello1 = hello1 + "index_2(X)  "
+            stateText = stateText + "index_2(X)  "
         End If
-        If (hello And &H8) = 8 Then
-            hello1 = hello1 + "index_3(O)  "
+        If (state And &H8) = 8 Then
+            stateText = stateText + "index_3(O)  "
         Else
-            hello1 = hello1 + "index_3(X)  "
+            stateText = stateText + "index_3(X)  "
         End If
-        Text1.Text = hello1
+        Text1.Text = stateText
     End Sub
 
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
