@@ -4,7 +4,6 @@ Public Class Form1
         Dim ret As Boolean
         ' Elements 0 to 17 make 18 bytes. Elements 6 to 17 are never set and stay zero.
         Dim CommandBuffer(0 To 17) As Byte
-        Dim hello As Boolean
         CommandBuffer(0) = &H1
         CommandBuffer(1) = &H2
         CommandBuffer(2) = &H64
@@ -13,11 +12,6 @@ Public Class Form1
         CommandBuffer(5) = 2
         ret = Usb_Qu_write(0, 0, CommandBuffer(0))
         If ret = True Then
-            hello = True
-        Else
-            hello = False
-        End If
-        If hello = True Then
             Text1.Text = " Send Success"
         Else
             Text1.Text = " Send Error"
@@ -27,7 +21,6 @@ Public Class Form1
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         Dim ret As Boolean
         Dim CommandBuffer(0 To 17) As Byte
-        Dim hello As Boolean
         CommandBuffer(0) = &H0
         CommandBuffer(1) = &H0
         CommandBuffer(2) = &H0
@@ -37,11 +30,6 @@ Public Class Form1
         CommandBuffer(5) = 1
         ret = Usb_Qu_write(0, 0, CommandBuffer(0))
         If ret = True Then
-            hello = True
-        Else
-            hello = False
-        End If
-        If hello = True Then
             Text1.Text = " All_off"
         Else
             Text1.Text = " Send Error"
