@@ -14,25 +14,15 @@ Public Class Form1Tests
         Return form.Controls("Text1").Text
     End Function
 
-    <Fact>
-    Public Sub UnitZeroPluggedIn_LampWriteAllOffAndReadState()
-        Dim form = ShowForm(Nothing)
+    <Theory>
+    <InlineData(Nothing, "index_0(O)  index_1(X)  index_2(X)  index_3(X)  ", " Send Success", " All_off")>
+    <InlineData("1,2,3", "index_0(X)  index_1(O)  index_2(O)  index_3(O)  ", " Send Error", " Send Error")>
+    Public Sub ReadStateLampWriteAndAllOff(units As String, readState As String, lampWrite As String, allOff As String)
+        Dim form = ShowForm(units)
         Try
-            Assert.Equal("index_0(O)  index_1(X)  index_2(X)  index_3(X)  ", ClickButton(form, "Button4"))
-            Assert.Equal(" Send Success", ClickButton(form, "Button3"))
-            Assert.Equal(" All_off", ClickButton(form, "Button2"))
-        Finally
-            form.Close()
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub UnitZeroMissing_WritesFailAndOtherUnitsShowReady()
-        Dim form = ShowForm("1,2,3")
-        Try
-            Assert.Equal("index_0(X)  index_1(O)  index_2(O)  index_3(O)  ", ClickButton(form, "Button4"))
-            Assert.Equal(" Send Error", ClickButton(form, "Button3"))
-            Assert.Equal(" Send Error", ClickButton(form, "Button2"))
+            Assert.Equal(readState, ClickButton(form, "Button4"))
+            Assert.Equal(lampWrite, ClickButton(form, "Button3"))
+            Assert.Equal(allOff, ClickButton(form, "Button2"))
         Finally
             form.Close()
         End Try
